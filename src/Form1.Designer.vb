@@ -33,6 +33,7 @@ Partial Class Form1
         Me.toolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.印刷PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.印刷プレビューVToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ページ設定ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.toolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.終了XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
@@ -76,7 +77,7 @@ Partial Class Form1
         '
         'ファイルFToolStripMenuItem
         '
-        Me.ファイルFToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.新規作成NToolStripMenuItem, Me.開くOToolStripMenuItem, Me.toolStripSeparator, Me.上書き保存SToolStripMenuItem, Me.toolStripSeparator1, Me.印刷PToolStripMenuItem, Me.印刷プレビューVToolStripMenuItem, Me.toolStripSeparator2, Me.終了XToolStripMenuItem, Me.ToolStripSeparator3})
+        Me.ファイルFToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.新規作成NToolStripMenuItem, Me.開くOToolStripMenuItem, Me.toolStripSeparator, Me.上書き保存SToolStripMenuItem, Me.toolStripSeparator1, Me.印刷PToolStripMenuItem, Me.印刷プレビューVToolStripMenuItem, Me.ページ設定ToolStripMenuItem, Me.toolStripSeparator2, Me.終了XToolStripMenuItem, Me.ToolStripSeparator3})
         Me.ファイルFToolStripMenuItem.Name = "ファイルFToolStripMenuItem"
         Me.ファイルFToolStripMenuItem.Size = New System.Drawing.Size(85, 22)
         Me.ファイルFToolStripMenuItem.Text = "ファイル(&F)"
@@ -121,6 +122,12 @@ Partial Class Form1
         Me.印刷プレビューVToolStripMenuItem.Name = "印刷プレビューVToolStripMenuItem"
         Me.印刷プレビューVToolStripMenuItem.Size = New System.Drawing.Size(178, 22)
         Me.印刷プレビューVToolStripMenuItem.Text = "印刷プレビュー(&V)"
+        '
+        'ページ設定ToolStripMenuItem
+        '
+        Me.ページ設定ToolStripMenuItem.Name = "ページ設定ToolStripMenuItem"
+        Me.ページ設定ToolStripMenuItem.Size = New System.Drawing.Size(178, 22)
+        Me.ページ設定ToolStripMenuItem.Text = "ページ設定"
         '
         'toolStripSeparator2
         '
@@ -302,6 +309,7 @@ Partial Class Form1
     Friend WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 印刷PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 印刷プレビューVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ページ設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ヘルプHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

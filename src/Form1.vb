@@ -115,7 +115,7 @@ Public Class Form1
         PrintPreviewDialog1.ShowDialog()
     End Sub
 
-    Private Sub ページ設定ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ページ設定ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ページ設定ToolStripMenuItem.Click
         PageSetupDialog1.PageSettings = Pagesetting
         PageSetupDialog1.ShowDialog()
     End Sub
@@ -203,7 +203,7 @@ Public Class Form1
     End Sub
 
     Private Sub 新規作成NToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 新規作成NToolStripMenuItem.Click
-
+        TextBox1.Text = ""
     End Sub
 
     Private Sub 終了XToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 終了XToolStripMenuItem.Click
