@@ -47,7 +47,7 @@ Public Class MenuTests
                 Dim lines = 0, previousDark = False
                 For y = 0 To image.Height - 1
                     Dim row = y
-                    Dim dark = Enumerable.Range(0, image.Width \ 3).Any(Function(x) image.GetPixel(x, row).A > 128 AndAlso image.GetPixel(x, row).GetBrightness() < 0.5)
+                    Dim dark = Enumerable.Range(0, image.Width \ 3).Select(Function(x) image.GetPixel(x, row)).Any(Function(pixel) pixel.A > 128 AndAlso pixel.GetBrightness() < 0.5)
                     If dark AndAlso Not previousDark Then lines += 1
                     previousDark = dark
                 Next
