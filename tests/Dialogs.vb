@@ -49,13 +49,4 @@ Module Dialogs
                    Accept(dialog)
                End Sub
     End Function
-
-    Function Find(Of T As Control)(parent As Control, name As String) As T
-        For Each child As Control In parent.Controls
-            If TypeOf child Is T AndAlso child.Name = name Then Return CType(child, T)
-            Dim found = Find(Of T)(child, name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 End Module

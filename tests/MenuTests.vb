@@ -135,7 +135,7 @@ Public Class MenuTests
         Dim landscape = False
         AddHandler form.PrintDocument1.PrintPage, Sub(sender, e) landscape = e.PageSettings.Landscape
         Answer(Sub(dialog)
-                   Find(Of RadioButton)(dialog, "radio_landscape").Checked = True
+                   CType(dialog.Controls.Find("radio_landscape", True).Single(), RadioButton).Checked = True
                    Accept(dialog)
                End Sub)
         form.ページ設定ToolStripMenuItem.PerformClick()
