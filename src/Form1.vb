@@ -33,9 +33,9 @@ Public Class Form1
     End Sub
 
     Private Sub 開くToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
-        TextBox1.Text = ""  '最初に内容をクリア
         '既存のテキストファイルを開く
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            TextBox1.Text = ""  '最初に内容をクリア
             Dim sFileName As String = OpenFileDialog1.FileName
             Dim hFile As Integer = FreeFile()
             Dim stline As String
@@ -105,6 +105,8 @@ Public Class Form1
             ' reload strprint.
             strprint = TextBox1.Text    '最初に戻す
         End If
+        font.Dispose()
+        format.Dispose()
     End Sub
 
 
@@ -154,14 +156,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The box is cleared before the dialog opens, so cancelling still leaves it empty.
+    ''' The box is cleared only once a file is chosen, so cancelling keeps its text.
     ''' </summary>
     Private Sub 開くOToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 開くOToolStripMenuItem.Click
-        ' 最初に内容をクリア
-        TextBox1.Text = ""
-
         ' 既存のテキストファイルを開く
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            ' 最初に内容をクリア
+            TextBox1.Text = ""
             Dim sFileName As String = OpenFileDialog1.FileName
             Dim hFile As Integer = FreeFile()
             Dim stline As String

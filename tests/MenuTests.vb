@@ -76,16 +76,17 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub OpenShowsTheFileLineByLineAndCancelLeavesTheBoxEmpty()
+    Sub OpenShowsTheFileLineByLineAndCancelKeepsTheText()
+        form.TextBox1.Text = "unsaved"
+        Answer(AddressOf Cancel)
+        form.開くOToolStripMenuItem.PerformClick()
+        Assert.Equal("unsaved", form.TextBox1.Text)
+
         Dim file = Path.Combine(folder, "memo.txt")
         IO.File.WriteAllText(file, "日本語の行" & vbLf & "second line")
         Answer(Enter(Of ComboBox)(file))
         form.開くOToolStripMenuItem.PerformClick()
         Assert.Equal("日本語の行" & vbCrLf & "second line" & vbCrLf, form.TextBox1.Text)
-
-        Answer(AddressOf Cancel)
-        form.開くOToolStripMenuItem.PerformClick()
-        Assert.Equal("", form.TextBox1.Text)
     End Sub
 
     <Fact>
